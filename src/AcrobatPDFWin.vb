@@ -151,7 +151,7 @@ Public Class AcrobatPDFWin
             End If
         End If
         ' The book list PDF is renamed to the sheet list once, when no sheet list exists yet.
-        If userSheetListFile.Exists = False Then userListFile.MoveTo(userSheetListPlace)
+        If userSheetListFile.Exists = False Then File.Move(userListPlace, userSheetListPlace)
         If userPlayFile.Exists = False Then System.IO.File.Copy("playlists.dat", userPlayPlace)
         If userList2File.Exists = False Then
             Try

@@ -1,0 +1,95 @@
+''' <summary>
+''' Starts the program's main window as My.Application does, on a user folder of its own, and
+''' answers the dialogs that a command opens while the test waits in it.
+''' </summary>
+Module Program
+    Public Home As String
+
+    Sub New()
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
+    End Sub
+
+    ''' <summary>
+    ''' Lays out a fresh user folder, with the sheet and play list lines given, and shows the main
+    ''' window. Without lines the first start copies the default data files.
+    ''' </summary>
+    Function Start(Optional ByVal sheets() As String = Nothing, Optional ByVal playlists() As String = Nothing) As AcrobatPDFWin
+        Home = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Path.Combine(Home, "selverix"))
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Home)
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        If sheets IsNot Nothing Then
+            File.WriteAllLines(UserFile("MBVsheets.dat"), sheets)
+            File.WriteAllLines(UserFile("MBVplaylists.dat"), playlists)
+            File.Copy("booklist.pdf", UserFile("MBVbooks.pdf"))
+            File.Copy("booklist.pdf", UserFile("MBVsheets.pdf"))
+        End If
+        Dim main As AcrobatPDFWin = MusicBookViewer.My.MyProject.Forms.AcrobatPDFWin
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    Function UserFile(ByVal name As String) As String
+        Return Path.Combine(Home, "selverix", name)
+    End Function
+
+    ''' <summary>
+    ''' A sheet PDF of its own in the user folder, so that the viewer can tell sheets apart.
+    ''' </summary>
+    Function Sheet(ByVal name As String) As String
+        Dim file As String = Path.Combine(Home, name)
+        IO.File.Copy("help.pdf", file)
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' Types a command into the command box, key by key, as Form_KeyDown takes it.
+    ''' </summary>
+    Sub Type(ByVal main As AcrobatPDFWin, ByVal ParamArray keys() As Keys)
+        Dim handler = GetType(AcrobatPDFWin).GetMethod("Form_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each key As Keys In keys
+            handler.Invoke(main, New Object() {main.TextBox1, New KeyEventArgs(key)})
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs each step, in order, on the next window that opens beside those open now: a dialog
+    ''' or a message box that the code under test is waiting in. Returns the texts seen in them.
+    ''' </summary>
+    Function OnDialogs(ByVal ParamArray steps() As Action(Of Form)) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim queue As New Queue(Of Action(Of Form))(steps)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso Not known.Contains(f))
+                                   If dialog Is Nothing Then Return
+                                   known.Add(dialog)
+                                   seen.Add(TextOf(dialog))
+                                   Dim stepToRun As Action(Of Form) = queue.Dequeue()
+                                   If queue.Count = 0 Then timer.Stop()
+                                   stepToRun(dialog)
+                               End Sub
+        timer.Start()
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' The caption and the strings that a window holds, a message box's text among them.
+    ''' </summary>
+    Function TextOf(ByVal window As Form) As String
+        Dim texts As New List(Of String) From {window.Text}
+        For Each field In window.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If field.FieldType Is GetType(String) Then texts.Add(CStr(field.GetValue(window)))
+        Next
+        Return String.Join(vbLf, texts)
+    End Function
+
+    ''' <summary>
+    ''' A step that answers a message box.
+    ''' </summary>
+    Function Answer(ByVal result As DialogResult) As Action(Of Form)
+        Return Sub(box) box.DialogResult = result
+    End Function
+End Module
