@@ -4,6 +4,7 @@
 ''' </summary>
 Module Program
     Public Home As String
+    Private main As AcrobatPDFWin
 
     Sub New()
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
@@ -11,20 +12,28 @@ Module Program
 
     ''' <summary>
     ''' Lays out a fresh user folder, with the sheet and play list lines given, and shows the main
-    ''' window. Without lines the first start copies the default data files.
+    ''' window. Without lines the first start copies the default data files. A "~" in a line stands for
+    ''' the user folder, where each sheet's file is made. oldBooks go where an older version kept them.
     ''' </summary>
-    Function Start(Optional ByVal sheets() As String = Nothing, Optional ByVal playlists() As String = Nothing) As AcrobatPDFWin
+    Function Start(Optional ByVal sheets() As String = Nothing, Optional ByVal playlists() As String = Nothing, _
+            Optional ByVal oldBooks() As String = Nothing) As AcrobatPDFWin
+        If main IsNot Nothing AndAlso Not main.IsDisposed Then main.Dispose()
         Home = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(Home, "selverix"))
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Home)
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        If oldBooks IsNot Nothing Then File.WriteAllLines(Path.Combine(Home, "MBVbooks.dat"), oldBooks)
         If sheets IsNot Nothing Then
+            sheets = sheets.Select(Function(line) line.Replace("~", Home)).ToArray()
+            For Each line As String In sheets
+                File.Copy("help.pdf", line.Split("*"c)(1))
+            Next
             File.WriteAllLines(UserFile("MBVsheets.dat"), sheets)
             File.WriteAllLines(UserFile("MBVplaylists.dat"), playlists)
             File.Copy("booklist.pdf", UserFile("MBVbooks.pdf"))
             File.Copy("booklist.pdf", UserFile("MBVsheets.pdf"))
         End If
-        Dim main As AcrobatPDFWin = MusicBookViewer.My.MyProject.Forms.AcrobatPDFWin
+        main = MusicBookViewer.My.MyProject.Forms.AcrobatPDFWin
         main.Show()
         Application.DoEvents()
         Return main
@@ -32,15 +41,6 @@ Module Program
 
     Function UserFile(ByVal name As String) As String
         Return Path.Combine(Home, "selverix", name)
-    End Function
-
-    ''' <summary>
-    ''' A sheet PDF of its own in the user folder, so that the viewer can tell sheets apart.
-    ''' </summary>
-    Function Sheet(ByVal name As String) As String
-        Dim file As String = Path.Combine(Home, name)
-        IO.File.Copy("help.pdf", file)
-        Return file
     End Function
 
     ''' <summary>
