@@ -60,20 +60,28 @@ Module Program
     Function OnDialogs(ByVal ParamArray steps() As Action(Of Form)) As List(Of String)
         Dim seen As New List(Of String)
         Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim queue As New Queue(Of Action(Of Form))(steps)
+        WaitForDialog(New Queue(Of Action(Of Form))(steps), known, seen)
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' A new timer for each step, since a timer does not tick again while its handler waits in a
+    ''' dialog that the step opened.
+    ''' </summary>
+    Private Sub WaitForDialog(ByVal steps As Queue(Of Action(Of Form)), ByVal known As HashSet(Of Form), ByVal seen As List(Of String))
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso Not known.Contains(f))
                                    If dialog Is Nothing Then Return
+                                   timer.Stop()
                                    known.Add(dialog)
                                    seen.Add(TextOf(dialog))
-                                   Dim stepToRun As Action(Of Form) = queue.Dequeue()
-                                   If queue.Count = 0 Then timer.Stop()
+                                   Dim stepToRun As Action(Of Form) = steps.Dequeue()
+                                   If steps.Count > 0 Then WaitForDialog(steps, known, seen)
                                    stepToRun(dialog)
                                End Sub
         timer.Start()
-        Return seen
-    End Function
+    End Sub
 
     ''' <summary>
     ''' The caption and the strings that a window holds, a message box's text among them.
@@ -84,6 +92,16 @@ Module Program
             If field.FieldType Is GetType(String) Then texts.Add(CStr(field.GetValue(window)))
         Next
         Return String.Join(vbLf, texts)
+    End Function
+
+    ''' <summary>
+    ''' The text of one page of a PDF file, as pdftotext reads it.
+    ''' </summary>
+    Function PdfText(ByVal file As String, ByVal page As Integer) As String
+        Dim reader As Process = Process.Start(New ProcessStartInfo("pdftotext", "-f " & page & " -l " & page & " """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text As String = reader.StandardOutput.ReadToEnd()
+        reader.WaitForExit()
+        Return text
     End Function
 
     ''' <summary>

@@ -1,0 +1,49 @@
+''' <summary>
+''' Jobs 10 and 11: the editors, opened from the main window, save their lists and PDFs on exit.
+''' </summary>
+Public Class EditorTests
+    <Fact>
+    Sub SheetListEditorSavesTheListAndItsPdfOnExit()
+        Dim sheets As New List(Of String)
+        For i As Integer = 1 To 40
+            sheets.Add(i.ToString("0000") & "*~/s" & i & ".pdf*Song " & i & "*1*")
+        Next
+        Dim main As AcrobatPDFWin = Start(sheets.ToArray(), {"First"})
+        Dim seen As List(Of String) = OnDialogs(Sub(editor As BookEditor)
+                                                      editor.DataGrid1.Select(0)
+                                                      editor.Button5.PerformClick()
+                                                      editor.Button2.PerformClick()
+                                                  End Sub, Answer(DialogResult.Yes))
+        main.BookListEditorToolStripMenuItem.PerformClick()
+        Assert.Contains("Changes not Saved. Save now?", seen(1))
+        Dim saved() As String = File.ReadAllLines(UserFile("MBVsheets.dat"))
+        Assert.Equal(41, saved.Length)
+        Assert.StartsWith("0041*", saved(40))
+        Assert.Contains("Song 1*", saved(40))
+        Dim first As String = PdfText(UserFile("MBVsheets.pdf"), 1)
+        Assert.Contains("Sheet List", first)
+        Assert.Contains("Short Name", first)
+        Assert.Contains("Song 1" & vbLf, first)
+        Dim second As String = PdfText(UserFile("MBVsheets.pdf"), 2)
+        Assert.Contains("Short Name", second)
+        Assert.Contains("Song 40", second)
+        Assert.DoesNotContain("Song 40", first)
+    End Sub
+
+    <Fact>
+    Sub PlayListEditorSavesTheListsAndTheirPdfOnExit()
+        Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*", "0002*~/b.pdf*Beta*1*"}, {"First*0002*0001"})
+        Dim seen As List(Of String) = OnDialogs(Sub(editor As PlayListEditor)
+                                                      editor.TextBox1.Text = "Second"
+                                                      editor.Button5.PerformClick()
+                                                      editor.Button4.PerformClick()
+                                                  End Sub, Answer(DialogResult.Yes))
+        main.PlayListEditorToolStripMenuItem.PerformClick()
+        Assert.Equal({"First*0002*0001", "Second"}, File.ReadAllLines(UserFile("MBVplaylists.dat")))
+        Dim text As String = PdfText(UserFile("MBVplaylists.pdf"), 1)
+        Assert.Contains("Play Lists", text)
+        For Each name As String In {"First", "Second", "Alpha", "Beta", "0001", "0002"}
+            Assert.Contains(name, text)
+        Next
+    End Sub
+End Class
