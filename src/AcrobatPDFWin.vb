@@ -667,6 +667,8 @@ Public Class AcrobatPDFWin
             AxAcroPDF1.setShowScrollbars(False)
             AxAcroPDF1.setShowToolbar(False)
         End If
+        ' A dialog that disposes itself instead of closing leaves this window disabled under Mono.
+        Me.Enabled = True
         Me.Update()
     End Sub
 
