@@ -28,7 +28,7 @@ Public Class HelpMenuTests
                   End Sub)
         main.PlayListEditorToolStripMenuItem.PerformClick()
         Dim about As About = normal
-        Assert.Contains(Application.ProductVersion, about.Label2.Text)
+        Assert.Equal("Version 1.0.0", about.Label2.Text)
         Assert.Equal("© Example Author", about.Label3.Text)
         Assert.Equal("info@musicviewer.example", about.Label4.Text)
         Assert.Equal("http://www.musicviewer.example/software/pdfviewer", about.Label5.Text)
