@@ -173,9 +173,7 @@ Public Class AcrobatPDFWin
             Dim arr() As String = (oldSR.ReadLine.Split("*"))
             str = arr(0) & "*"
             str += arr(1) & "*"
-            ' When the path has no backslash, LastIndexOf returns -1 and the whole path becomes
-            ' the file name.
-            str += arr(1).Substring(arr(1).LastIndexOf("\") + 1) & "*"
+            str += Path.GetFileName(arr(1)) & "*"
             str += "1*"
             str += arr(2)
             sheetSW.WriteLine(str)

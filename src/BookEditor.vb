@@ -313,9 +313,8 @@ Public Class BookEditor
             If subdirs Then
                 Dim dirs() As String = Directory.GetDirectories(sfolder)
                 For count As Integer = 0 To dirs.Length - 1
-                    ' GetDirectories returns full paths. Only the last segment is kept and joined
-                    ' back onto sfolder.
-                    listfiles(sfolder + dirs(count).Substring(dirs(count).LastIndexOf("\")), True)
+                    ' GetDirectories returns full paths.
+                    listfiles(dirs(count), True)
                 Next
             End If
         Catch
@@ -344,8 +343,7 @@ Public Class BookEditor
         aRow = dt.NewRow()
         aRow(0) = aString
         aRow(1) = fname
-        ' The short name is the part after the last backslash, the file name without its folders.
-        aRow(2) = aRow(1).Substring(aRow(1).LastIndexOf("\") + 1) ' Short file name exclusive folder names
+        aRow(2) = Path.GetFileName(fname) ' Short file name exclusive folder names
         aRow(3) = "1"
         aRow(4) = "(No User Notes)"
         dt.Rows.Add(aRow)

@@ -130,13 +130,13 @@ Public Class FileListWindow
         For i As Integer = 0 To directories.Length - 1
             ' The "<DIR> " prefix is how folder-down and load-file tell folders from files, so it
             ' must stay identical in all three places.
-            ListBox1.Items.Add("<DIR> " + directories(i).Substring(directories(i).LastIndexOf("\") + 1))
+            ListBox1.Items.Add("<DIR> " + IO.Path.GetFileName(directories(i)))
         Next
         ' put the pdfs below the directories
         For i As Integer = 0 To files.Length - 1
             ' A name without a dot is compared whole, since LastIndexOf returns -1.
             If files(i).Substring(files(i).LastIndexOf(".") + 1).ToLower = "pdf" Then
-                ListBox1.Items.Add(files(i).Substring(files(i).LastIndexOf("\") + 1))
+                ListBox1.Items.Add(IO.Path.GetFileName(files(i)))
             End If
         Next
     End Sub
@@ -185,11 +185,11 @@ Public Class FileListWindow
         End If
     End Sub
     Private Sub FolderUp_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If folder.IndexOf("\") <> -1 Then
+        If folder.IndexOfAny({"\"c, "/"c}) <> -1 Then
             ' Remembers the folder being left, in its list form, so the selection can return to it
             ' after moving up.
-            Dim lastfolder As String = "<DIR> " + folder.Substring(folder.LastIndexOf("\") + 1)
-            folder = folder.Substring(0, folder.LastIndexOf("\"))
+            Dim lastfolder As String = "<DIR> " + folder.Substring(folder.LastIndexOfAny({"\"c, "/"c}) + 1)
+            folder = folder.Substring(0, folder.LastIndexOfAny({"\"c, "/"c}))
             ' Two characters means only the drive remains, e.g. "C:\Scores" becomes "C:", so the
             ' drive list is shown instead.
             If folder.Length <> 2 Then

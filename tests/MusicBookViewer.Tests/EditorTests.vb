@@ -31,6 +31,24 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Sub SheetListEditorAddsTheSheetsOfAFolderAndItsSubfolders()
+        Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*"}, {"First*0001"})
+        Dim music As String = Path.Combine(Home, "music")
+        Directory.CreateDirectory(Path.Combine(music, "jazz"))
+        File.Copy("help.pdf", Path.Combine(music, "top.pdf"))
+        File.Copy("help.pdf", Path.Combine(music, "jazz", "tune.pdf"))
+        Dim seen As List(Of String) = OnDialogs(Sub(editor As BookEditor)
+                                                      editor.FolderBrowserDialog1.SelectedPath = music
+                                                      editor.AddBooksFromFolderToolStripMenuItem.PerformClick()
+                                                      editor.Button2.PerformClick()
+                                                  End Sub, Answer(DialogResult.OK), Answer(DialogResult.Yes), Answer(DialogResult.Yes))
+        main.BookListEditorToolStripMenuItem.PerformClick()
+        Assert.Contains("Include PDF Files in Subfolders ?", seen(2))
+        Dim shortNames = File.ReadAllLines(UserFile("MBVsheets.dat")).Select(Function(line) line.Split("*"c)(2))
+        Assert.Equal({"Alpha", "top.pdf", "tune.pdf"}, shortNames)
+    End Sub
+
+    <Fact>
     Sub PlayListEditorSavesTheListsAndTheirPdfOnExit()
         Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*", "0002*~/b.pdf*Beta*1*"}, {"First*0002*0001"})
         Dim seen As List(Of String) = OnDialogs(Sub(editor As PlayListEditor)

@@ -6,8 +6,8 @@
 Public Class StartTests
     <Fact>
     Sub FirstStartMakesTheUserFolderAndShowsWelcome()
-        Dim main As AcrobatPDFWin = Start(oldBooks:={"0001*C:\m\a.pdf*x"})
-        Assert.Equal({"0001*C:\m\a.pdf*a.pdf*1*x"}, File.ReadAllLines(UserFile("MBVsheets.dat")))
+        Dim main As AcrobatPDFWin = Start(oldBooks:={"0001*C:\m\a.pdf*x", "0002*/m/b.pdf*"})
+        Assert.Equal({"0001*C:\m\a.pdf*a.pdf*1*x", "0002*/m/b.pdf*b.pdf*1*"}, File.ReadAllLines(UserFile("MBVsheets.dat")))
         Assert.False(File.Exists(UserFile("MBVbooks.dat")))
         Assert.True(File.Exists(UserFile("MBVplaylists.dat")))
         Assert.True(File.Exists(UserFile("MBVsheets.pdf")))
