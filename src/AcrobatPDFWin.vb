@@ -854,7 +854,7 @@ Public Class AcrobatPDFWin
             ' The first token of the button text is the sheet key, loaded through the "/" branch
             ' at its stored page.
             loadfile("/" & btnA(0))
-            Dim sb() As String = list_songs.Item(0).split("*")
+            Dim sb() As String = list_songs.Item(selectedPL).split("*")
             For i = 0 To sb.Length - 1
                 If sb(i) = btnA(0) Then play_no = i : Exit Sub
             Next
