@@ -209,8 +209,9 @@ Public Class FullLists
     Public Sub createGrid()
 
         Dim MyBindingSource As New BindingSource
-        DataGridView1.DataSource = MyBindingSource
+        ' The source is filled before it is bound, so that the columns exist under Mono too.
         MyBindingSource.DataSource = ds.Tables(0)
+        DataGridView1.DataSource = MyBindingSource
 
         DataGridView1.Columns(0).Width = 25
         For i As Integer = 1 To 10

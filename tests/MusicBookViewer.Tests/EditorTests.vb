@@ -49,19 +49,35 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Sub PlayListEditorSavesTheListsAndTheirPdfOnExit()
-        Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*", "0002*~/b.pdf*Beta*1*"}, {"First*0002*0001"})
+    Sub PlayListEditorEditsTheListsAndSavesThemWithTheirPdfOnExit()
+        Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*", "0002*~/b.pdf*Beta*1*", "0003*~/c.pdf*Gamma*1*"}, {"First*0002*0009*0001*0003", "Other*0001"})
+        Dim dropped() As String = Nothing
         Dim seen As List(Of String) = OnDialogs(Sub(editor As PlayListEditor)
-                                                      editor.TextBox1.Text = "Second"
+                                                      dropped = File.ReadAllLines(UserFile("MBVplaylists.dat"))
                                                       editor.Button5.PerformClick()
+                                                      editor.TextBox1.Text = "FIRST"
+                                                      editor.Button5.PerformClick()
+                                                      editor.TextBox1.Text = "A very long name"
+                                                      editor.Button5.PerformClick()
+                                                      editor.ListBox1.SelectedIndex = 0
+                                                      editor.ListBox2.SelectedIndex = 1
+                                                      editor.Button1.PerformClick()
+                                                      editor.ListBox2.SelectedIndex = 2
+                                                      editor.Button2.PerformClick()
+                                                      editor.ListBox1.SelectedIndex = 1
+                                                      editor.Button6.PerformClick()
                                                       editor.Button4.PerformClick()
-                                                  End Sub, Answer(DialogResult.Yes))
+                                                  End Sub, Answer(DialogResult.OK), Answer(DialogResult.OK), Answer(DialogResult.Yes))
         main.PlayListEditorToolStripMenuItem.PerformClick()
-        Assert.Equal({"First*0002*0001", "Second"}, File.ReadAllLines(UserFile("MBVplaylists.dat")))
+        Assert.Equal({"First*0002*0001*0003", "Other*0001"}, dropped)
+        Assert.Contains("Play List name must not be empty", seen(1))
+        Assert.Contains("Play List name must be unique", seen(2))
+        Assert.Equal({"First*0001*0002", "A very long "}, File.ReadAllLines(UserFile("MBVplaylists.dat")))
         Dim text As String = PdfText(UserFile("MBVplaylists.pdf"), 1)
         Assert.Contains("Play Lists", text)
-        For Each name As String In {"First", "Second", "Alpha", "Beta", "0001", "0002"}
+        For Each name As String In {"First", "A very long", "Alpha", "Beta", "0001", "0002"}
             Assert.Contains(name, text)
         Next
+        Assert.DoesNotContain("Other", text)
     End Sub
 End Class

@@ -5,6 +5,7 @@
 Module Program
     Public Home As String
     Private main As AcrobatPDFWin
+    Private ReadOnly waiting As New List(Of Timer)
 
     Sub New()
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
@@ -18,6 +19,8 @@ Module Program
     Function Start(Optional ByVal sheets() As String = Nothing, Optional ByVal playlists() As String = Nothing, _
             Optional ByVal oldBooks() As String = Nothing) As AcrobatPDFWin
         If main IsNot Nothing AndAlso Not main.IsDisposed Then main.Dispose()
+        waiting.ForEach(Sub(timer) timer.Dispose())
+        waiting.Clear()
         Home = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(Home, "selverix"))
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Home)
@@ -44,12 +47,12 @@ Module Program
     End Function
 
     ''' <summary>
-    ''' Types a command into the command box, key by key, as Form_KeyDown takes it.
+    ''' Types keys into a window, one by one, as its Form_KeyDown takes them.
     ''' </summary>
-    Sub Type(ByVal main As AcrobatPDFWin, ByVal ParamArray keys() As Keys)
-        Dim handler = GetType(AcrobatPDFWin).GetMethod("Form_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+    Sub Type(ByVal window As Form, ByVal ParamArray keys() As Keys)
+        Dim handler = window.GetType().GetMethod("Form_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For Each key As Keys In keys
-            handler.Invoke(main, New Object() {main.TextBox1, New KeyEventArgs(key)})
+            handler.Invoke(window, New Object() {window, New KeyEventArgs(key)})
         Next
     End Sub
 
@@ -70,6 +73,7 @@ Module Program
     ''' </summary>
     Private Sub WaitForDialog(ByVal steps As Queue(Of Action(Of Form)), ByVal known As HashSet(Of Form), ByVal seen As List(Of String))
         Dim timer As New Timer With {.Interval = 50}
+        waiting.Add(timer)
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso Not known.Contains(f))
                                    If dialog Is Nothing Then Return
