@@ -33,10 +33,7 @@ Public Class EditorTests
     <Fact>
     Sub SheetListEditorAddsTheSheetsOfAFolderAndItsSubfolders()
         Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*"}, {"First*0001"})
-        Dim music As String = Path.Combine(Home, "music")
-        Directory.CreateDirectory(Path.Combine(music, "jazz"))
-        File.Copy("help.pdf", Path.Combine(music, "top.pdf"))
-        File.Copy("help.pdf", Path.Combine(music, "jazz", "tune.pdf"))
+        Dim music As String = MusicFolder()
         Dim seen As List(Of String) = OnDialogs(Sub(editor As BookEditor)
                                                       editor.FolderBrowserDialog1.SelectedPath = music
                                                       editor.AddBooksFromFolderToolStripMenuItem.PerformClick()

@@ -5,10 +5,7 @@ Public Class FileSystemTests
     <Fact>
     Sub BrowsesByNameAndLoadsAPdfIntoTheLists()
         Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*"}, {"First*0001", "Second"})
-        Dim music As String = Path.Combine(Home, "music")
-        Directory.CreateDirectory(Path.Combine(music, "jazz"))
-        File.Copy("help.pdf", Path.Combine(music, "top.pdf"))
-        File.Copy("help.pdf", Path.Combine(music, "jazz", "tune.pdf"))
+        Dim music As String = MusicFolder()
         File.WriteAllLines(UserFile("MBV.ini"), {music})
         Dim inMusic, inJazz, backUp As String()
         OnDialogs(Sub(window As FileListWindow)

@@ -42,6 +42,17 @@ Module Program
         Return main
     End Function
 
+    ''' <summary>
+    ''' A folder in the user folder with top.pdf and a subfolder jazz with tune.pdf.
+    ''' </summary>
+    Function MusicFolder() As String
+        Dim music As String = Path.Combine(Home, "music")
+        Directory.CreateDirectory(Path.Combine(music, "jazz"))
+        File.Copy("help.pdf", Path.Combine(music, "top.pdf"))
+        File.Copy("help.pdf", Path.Combine(music, "jazz", "tune.pdf"))
+        Return music
+    End Function
+
     Function UserFile(ByVal name As String) As String
         Return Path.Combine(Home, "selverix", name)
     End Function
