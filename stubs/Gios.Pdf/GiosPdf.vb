@@ -179,6 +179,7 @@ Public Class PdfTable
     Friend BorderWidth As Double
     Friend Alignment As ContentAlignment
     Friend ReadOnly Padding As Double
+    Friend ReadOnly RowHeight As Double
     Friend Headers() As String
     Friend Cells()() As String
     Friend Widths() As Integer
@@ -193,6 +194,7 @@ Public Class PdfTable
         Me.Font = font
         ForeColor = color
         Padding = cellPadding
+        RowHeight = PdfDocument.ToXFont(font).GetHeight() + 2 * cellPadding
         ReDim Headers(columns - 1)
         ReDim Cells(rows - 1)
         For r As Integer = 0 To rows - 1
@@ -243,12 +245,6 @@ Public Class PdfTable
         End Get
     End Property
 
-    Friend ReadOnly Property RowHeight As Double
-        Get
-            Return PdfDocument.ToXFont(Font).GetHeight() + 2 * Padding
-        End Get
-    End Property
-
     ''' <summary>
     ''' Takes the next rows that fit the area under the headers row, at least one.
     ''' </summary>
@@ -290,16 +286,18 @@ Public Class PdfTablePage
             ByVal fore As Color, ByVal back As Color, ByVal alignment As ContentAlignment, ByVal share As Double, ByVal isHeader As Boolean)
         Dim x As Double = area.Rect.X
         Dim pen As New XPen(PdfDocument.ToXColor(table.BorderColor), table.BorderWidth)
+        Dim backBrush As New XSolidBrush(PdfDocument.ToXColor(back))
+        Dim foreBrush As New XSolidBrush(PdfDocument.ToXColor(fore))
         For c As Integer = 0 To texts.Length - 1
             Dim cell As New XRect(x, y, table.Widths(c) * share, table.RowHeight)
-            gfx.DrawRectangle(New XSolidBrush(PdfDocument.ToXColor(back)), cell)
+            gfx.DrawRectangle(backBrush, cell)
             If table.BorderWidth > 0 Then gfx.DrawRectangle(pen, cell)
             Dim cellAlignment As ContentAlignment = alignment
             If Not isHeader AndAlso table.Columns(c).Alignment.HasValue Then cellAlignment = table.Columns(c).Alignment.Value
             Dim state As XGraphicsState = gfx.Save()
             gfx.IntersectClip(cell)
             Dim inner As New XRect(cell.X + table.Padding, cell.Y + table.Padding, cell.Width - 2 * table.Padding, cell.Height - 2 * table.Padding)
-            gfx.DrawString(texts(c), font, New XSolidBrush(PdfDocument.ToXColor(fore)), inner, PdfDocument.ToFormat(cellAlignment))
+            gfx.DrawString(texts(c), font, foreBrush, inner, PdfDocument.ToFormat(cellAlignment))
             gfx.Restore(state)
             x += cell.Width
         Next
