@@ -416,6 +416,7 @@ Public Class BookEditor
                 changed = True
             End If
         Next index2
+        dt.AcceptChanges()
         DataGrid1.Refresh()
         Me.Update()
     End Sub

@@ -31,18 +31,20 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Sub SheetListEditorAddsTheSheetsOfAFolderAndItsSubfolders()
+    Sub SheetListEditorAddsTheSheetsOfAFolderAndItsSubfoldersAndDeletesOne()
         Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*"}, {"First*0001"})
         Dim music As String = MusicFolder()
         Dim seen As List(Of String) = OnDialogs(Sub(editor As BookEditor)
                                                       editor.FolderBrowserDialog1.SelectedPath = music
                                                       editor.AddBooksFromFolderToolStripMenuItem.PerformClick()
+                                                      editor.DataGrid1.Select(1)
+                                                      editor.Button6.PerformClick()
                                                       editor.Button2.PerformClick()
                                                   End Sub, Answer(DialogResult.OK), Answer(DialogResult.Yes), Answer(DialogResult.Yes))
         main.BookListEditorToolStripMenuItem.PerformClick()
         Assert.Contains("Include PDF Files in Subfolders ?", seen(2))
         Dim shortNames = File.ReadAllLines(UserFile("MBVsheets.dat")).Select(Function(line) line.Split("*"c)(2))
-        Assert.Equal({"Alpha", "top.pdf", "tune.pdf"}, shortNames)
+        Assert.Equal({"Alpha", "tune.pdf"}, shortNames)
     End Sub
 
     <Fact>
