@@ -97,14 +97,14 @@ Partial Class AcrobatPDFWin
         'Menu04ToolStripMenuItem
         '
         Me.Menu04ToolStripMenuItem.Name = "Menu04ToolStripMenuItem"
-        Me.Menu04ToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D4), System.Windows.Forms.Keys)
+        Me.Menu04ToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D3), System.Windows.Forms.Keys)
         Me.Menu04ToolStripMenuItem.Size = New System.Drawing.Size(120, 20)
         Me.Menu04ToolStripMenuItem.Text = "03 Song List on/off"
         '
         'FileListToolStripMenuItem
         '
         Me.FileListToolStripMenuItem.Name = "FileListToolStripMenuItem"
-        Me.FileListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D3), System.Windows.Forms.Keys)
+        Me.FileListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D4), System.Windows.Forms.Keys)
         Me.FileListToolStripMenuItem.Size = New System.Drawing.Size(99, 20)
         Me.FileListToolStripMenuItem.Text = "04 File System"
         '

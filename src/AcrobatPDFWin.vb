@@ -546,9 +546,16 @@ Public Class AcrobatPDFWin
                 'Playlist commands
                 'Select new Play List
             ElseIf command.StartsWith("00") And command.Length > 2 Then
-                selectedPL = CInt(command.Substring(2))
-                changedPL = True
-                playlist_player(command.Substring(2))
+                ' playlist_player throws on a list number that does not exist, before any state
+                ' changes, so selectedPL keeps the list that is playing.
+                Try
+                    playlist_player(command.Substring(2))
+                    selectedPL = CInt(command.Substring(2))
+                    changedPL = True
+                Catch ex As Exception
+                    MessageBox.Show("Invalid command." & vbNewLine & vbNewLine & _
+                        "Press Enter Key to continue", "Input Error")
+                End Try
                 'Show Play List panel
             ElseIf command = "00" Then
                 setpanel2text()
@@ -639,7 +646,6 @@ Public Class AcrobatPDFWin
                 ' A bare number goes to that page in the current document.
                 Try
                     Dim ic As Integer = CInt(command)
-                    MessageBox.Show(ic)
                     Try
                         AxAcroPDF1.setCurrentPage(ic)
                     Catch ex As Exception
@@ -769,8 +775,8 @@ Public Class AcrobatPDFWin
     ''' at the first sheet.
     ''' </summary>
     Public Sub playlist_player(ByVal no As String)
-        to_play = New ArrayList
         Dim song_list() As String = CStr(list_songs.Item(CInt(no))).Split("*")
+        to_play = New ArrayList
         For i As Integer = 0 To song_list.Length - 1
             to_play.Add(song_list(i))
         Next
@@ -829,6 +835,7 @@ Public Class AcrobatPDFWin
                             long_str = long_str.Substring(0, long_str.Length - 1)
                             myButtonSize = TextRenderer.MeasureText(long_str, font)
                         End While
+                        font.Dispose()
                         objBut(i).Text = long_str
                         AddHandler objBut(i).Click, AddressOf loadfile3
                         Panel1.Controls.Add(objBut(i))
@@ -836,7 +843,7 @@ Public Class AcrobatPDFWin
                     End If
                 Next
             Next
-            objBut(0).BackColor = Color.LightGreen
+            If objBut(0) IsNot Nothing Then objBut(0).BackColor = Color.LightGreen
         End If
     End Sub
     Private Sub loadfile3(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -27,8 +27,8 @@ Public Class BookEditor
     Dim count As Integer = 1
     Dim changed As Boolean
     ''' <summary>
-    ''' renumber is set whenever a number had to be padded to four digits, and it forces a save on
-    ''' exit. updateList is set True only after the user chooses to save on exit.
+    ''' renumber is set whenever a stored number had to be padded to four digits, and it forces a
+    ''' save on exit. updateList is set True only after the user chooses to save on exit.
     ''' </summary>
     Public updateList, renumber As Boolean
     Public fileshort As Boolean = True
@@ -281,9 +281,9 @@ Public Class BookEditor
 
 
     Private Sub AddBooksFromFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddBooksFromFolderToolStripMenuItem.Click
-        FolderBrowserDialog1.ShowDialog()
+        Dim result As DialogResult = FolderBrowserDialog1.ShowDialog()
         FolderBrowserDialog1.ShowNewFolderButton = False
-        If FolderBrowserDialog1.SelectedPath <> String.Empty Then
+        If result = DialogResult.OK AndAlso FolderBrowserDialog1.SelectedPath <> String.Empty Then
             fillist = New ArrayList
             If MessageBox.Show("Include PDF Files in Subfolders ?", "User prompt", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 listfiles(FolderBrowserDialog1.SelectedPath, True)
@@ -325,8 +325,7 @@ Public Class BookEditor
         count += 1
         Dim aString As String = String.Empty
         ' Produces three digits, and the check below pads to four. For example, 7 gives "007" then
-        ' "0007", 150 gives "0150", and 1000 and above stay as is. Every number below 1000 sets
-        ' renumber.
+        ' "0007", 150 gives "0150", and 1000 and above stay as is.
         Select Case count
             Case Is < 10
                 aString = "00" + CStr(count)
@@ -336,7 +335,6 @@ Public Class BookEditor
                 aString = CStr(count)
         End Select
         If aString.Length = 3 Then
-            renumber = True
             aString = "0" + aString
         End If
         Dim aRow As DataRow
@@ -446,7 +444,6 @@ Public Class BookEditor
                     TextBox3.Text = ""
                     Exit Sub
                 End Try
-                dt.Rows(index2).Item(3) = TextBox3.Text
                 dt.Rows(index2).Item(4) = TextBox1.Text
                 done = True
                 dt.AcceptChanges()
@@ -555,6 +552,7 @@ Public Class BookEditor
             ' Runs the exit prompt only when changed is set. Closing without changes skips it,
             ' including the renumber save.
             close_Button_exit_Menu(Nothing, Nothing)
+            e.Cancel = changed
         End If
     End Sub
 
@@ -657,7 +655,6 @@ Public Class BookEditor
                     aString = CStr(count)
             End Select
             If aString.Length = 3 Then
-                renumber = True
                 aString = "0" + aString
             End If
             ' Splitting on "*" means a field containing "*" shifts the copied values.

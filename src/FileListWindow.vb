@@ -157,8 +157,8 @@ Public Class FileListWindow
     End Sub
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         ' The buttons act on file_short rather than reading the list box, so it must follow every
-        ' selection change.
-        file_short = ListBox1.SelectedItem.ToString
+        ' selection change. An emptied list keeps the last one.
+        If ListBox1.SelectedItem IsNot Nothing Then file_short = ListBox1.SelectedItem.ToString
     End Sub
     Private Sub FolderDown_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         If ListBox1.Items.Count > 0 Then
@@ -208,8 +208,8 @@ Public Class FileListWindow
         End If
     End Sub
     Private Sub LoadFile_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        ' make sure the clicked item is on the list and not a directory    
-        If ListBox1.Items.Count > 0 AndAlso Not file_short.StartsWith("<DIR> ") Then
+        ' make sure the clicked item is on the list and not a directory or a drive
+        If ListBox1.Items.Count > 0 AndAlso Not file_short.StartsWith("<DIR> ") AndAlso file_short.Length <> 3 Then
             fileToLoad = folder + "\" + file_short
             ' save the folder to the MBV.ini file (in the application data folder) 
             Dim app_dir As New System.IO.StreamWriter(iniPlace, False)
@@ -251,7 +251,7 @@ Public Class FileListWindow
                 ' add the new listing to the hash table
                 AcrobatPDFWin.ht.Add(idS, fileToLoad & "|" & file_short & "|1|(No User Notes)")
             End If
-            If CheckBox2.Checked Then
+            If CheckBox2.Checked AndAlso ComboBox1.SelectedIndex <> -1 Then
                 ' add the song to the selected playlist
                 playlists(ComboBox1.SelectedIndex) = playlists(ComboBox1.SelectedIndex).ToString & "*" & idS
                 ' save the file

@@ -42,9 +42,10 @@ Public Class FullLists
             AcrobatPDFWin.playlist_player(command2)
         End If
 
-        ' The first three controls of Panel1 are left as they are. Each other control whose text
-        ' starts with command is highlighted and scrolled into view, and the rest are turned
-        ' white.
+        ' The first three controls of Panel1 are left as they are. Once a sheet is chosen, each
+        ' other control whose text starts with command is highlighted and scrolled into view, and
+        ' the rest are turned white.
+        If command = String.Empty Then Exit Sub
         For i As Integer = 3 To AcrobatPDFWin.Panel1.Controls.Count - 1
             If AcrobatPDFWin.Panel1.Controls(i).Text.StartsWith(command) Then
                 AcrobatPDFWin.Panel1.Controls(i).BackColor = Color.LightGreen
@@ -192,12 +193,12 @@ Public Class FullLists
             dr(0) = a
             Dim b As Integer
             For b = 0 To 9
-                If a * 10 + b >= AcrobatPDFWin.ht.Count Then Exit For
+                If a * 10 + b >= total.Count Then Exit For
                 Dim arr() As String = total.Item(a * 10 + b).ToString.Split("|")
                 dr(b + 1) = arr(0)
             Next
             dt.Rows.Add(dr)
-            If a * 10 + b >= AcrobatPDFWin.ht.Count Then Exit For
+            If a * 10 + b >= total.Count Then Exit For
         Next
 
         ds.Tables.Add(dt)
@@ -212,6 +213,8 @@ Public Class FullLists
         ' The source is filled before it is bound, so that the columns exist under Mono too.
         MyBindingSource.DataSource = ds.Tables(0)
         DataGridView1.DataSource = MyBindingSource
+        ' A new grid shows its first page.
+        pos = 0
 
         DataGridView1.Columns(0).Width = 25
         For i As Integer = 1 To 10
@@ -242,7 +245,7 @@ Public Class FullLists
             Exit Sub
 
         ElseIf e.KeyCode = Keys.Add Then
-            createSheetListGrid(selectedPL)
+            createSheetListGrid(pl_no)
             mode = 3
             Exit Sub
 
@@ -258,7 +261,7 @@ Public Class FullLists
             Exit Sub
 
         ElseIf e.KeyCode = Keys.Decimal Then
-            MyBase.Dispose()
+            Me.Close()
             Exit Sub
 
         Else
@@ -283,7 +286,7 @@ Public Class FullLists
 
     Private Sub Add_Button(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
         Label2.Text = String.Empty
-        createSheetListGrid(selectedPL)
+        createSheetListGrid(pl_no)
         mode = 3
     End Sub
 
@@ -302,7 +305,7 @@ Public Class FullLists
 
     Private Sub Decimal_Button(ByVal sender As Object, ByVal e As EventArgs) Handles Button6.Click
         Label2.Text = String.Empty
-        MyBase.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub klik(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataGridView1.MouseClick
@@ -330,7 +333,7 @@ Public Class FullLists
                     ' non-numeric or out-of-range value ends in the error text.
                     Dim arr() As String = total.Item(command).split("|")
                     command = arr(1)
-                    MyBase.Dispose()
+                    Me.Close()
                 Catch ex As Exception
                     command = String.Empty
                     Label2.Text = errortext
@@ -358,7 +361,7 @@ Public Class FullLists
                 Try
                     ' Element 0 of a playlist line is its name, so sheet 0 is element 1.
                     command = arr(CInt(command) + 1)
-                    MyBase.Dispose()
+                    Me.Close()
                 Catch ex As Exception
                     command = String.Empty
                     Label2.Text = errortext

@@ -111,8 +111,8 @@ Public Class PlayListEditor
         End If
         For no As Integer = 0 To playlists.Count - 1
             Dim ar() As String = playlists.Item(no).split("*")
-            ' The comparison ignores case.
-            If TextBox1.Text.ToLower = ar(0).ToLower Then
+            ' The comparison ignores case and takes the name as it is stored, cut to 12 characters.
+            If Strings.Left(TextBox1.Text, 12).ToLower = ar(0).ToLower Then
                 MessageBox.Show("Play List name must be unique", "Input Error")
                 TextBox1.Text = ""
                 Return
@@ -131,6 +131,7 @@ Public Class PlayListEditor
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         selectedListNo = ListBox1.SelectedIndex
         Buttonstate1()
+        If selectedListNo = -1 Then Exit Sub
         Dim nonexistent As Boolean = False ' flag for missing sheets in PL
         For no As Integer = 0 To playlists.Count - 1
             Dim ar() As String = playlists.Item(no).split("*")
@@ -271,6 +272,7 @@ Public Class PlayListEditor
     Private Sub PlayListEditor_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' This handler asks to save when the window is closed from the title bar.
         If changed Then ExitToolStripMenuItem_Click(Nothing, Nothing)
+        e.Cancel = changed
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click, Button4.Click
         If changed Then
@@ -298,10 +300,13 @@ Public Class PlayListEditor
     End Sub
 
     Private Sub deletePL_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        ' The list selected before the list boxes are cleared is removed, and none once the rebuilt
+        ' ListBox1 has no selection.
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
+        playlists.RemoveAt(ListBox1.SelectedIndex)
         ListBox2.Items.Clear()
         ListBox1.Items.Clear()
         ' ListBox1 is rebuilt from playlists so both keep the same order.
-        playlists.RemoveAt(selectedListNo)
         For no As Integer = 0 To playlists.Count - 1
             Dim ar() As String = playlists.Item(no).split("*")
             ListBox1.Items.Add(ar(0))

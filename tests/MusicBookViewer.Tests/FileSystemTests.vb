@@ -32,4 +32,18 @@ Public Class FileSystemTests
         Assert.Equal(record(1), main.AxAcroPDF1.src)
         Assert.True(main.Enabled)
     End Sub
+
+    <Fact>
+    Sub LoadsAPdfIntoTheSheetListWhenThereIsNoPlayList()
+        Dim main As AcrobatPDFWin = Start({"0001*~/a.pdf*Alpha*1*"}, {})
+        File.WriteAllLines(UserFile("MBV.ini"), {MusicFolder()})
+        OnDialogs(Sub(window As FileListWindow)
+                      window.ListBox1.SelectedIndex = 1
+                      window.CheckBox2.Checked = True
+                      window.Button3.PerformClick()
+                  End Sub)
+        main.FileListToolStripMenuItem.PerformClick()
+        Assert.StartsWith("0002*", File.ReadAllLines(UserFile("MBVsheets.dat")).Last())
+        Assert.Equal("top.pdf", Path.GetFileName(main.AxAcroPDF1.src))
+    End Sub
 End Class

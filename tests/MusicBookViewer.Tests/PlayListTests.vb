@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class PlayListTests
     Private ReadOnly sheets() As String = {"0001*~/a.pdf*Alpha*1*", "0002*~/b.pdf*Beta*1*", "0003*~/c.pdf*Gamma*1*", "0004*~/d.pdf*Delta*1*"}
-    Private ReadOnly lists() As String = {"A*0001*0002", "B*0003*0004*0002"}
+    Private ReadOnly lists() As String = {"A*0001*0002", "B*0003*0004*0002", "C*0009*0001"}
 
     Private Function Shown(ByVal main As AcrobatPDFWin) As String
         Return Path.GetFileName(main.AxAcroPDF1.src)
@@ -15,7 +15,7 @@ Public Class PlayListTests
         Type(main, Keys.F10)
         Assert.Equal(145, main.Panel2.Width)
         Dim listButtons = main.Panel2.Controls.OfType(Of Button)().ToList()
-        Assert.Equal({"0000 A", "0001 B"}, listButtons.Select(Function(b) b.Text))
+        Assert.Equal({"0000 A", "0001 B", "0002 C"}, listButtons.Select(Function(b) b.Text))
         listButtons(1).PerformClick()
         Assert.Equal("c.pdf", Shown(main))
         Dim songs = main.Panel1.Controls.OfType(Of Button)().Select(Function(b) b.Text.Split(" "c)(0))
@@ -23,6 +23,14 @@ Public Class PlayListTests
         Type(main, Keys.NumPad0, Keys.NumPad0, Keys.NumPad0, Keys.Enter)
         Assert.Equal("a.pdf", Shown(main))
         Assert.Equal(0, main.selectedPL)
+        Dim seen As List(Of String) = OnDialogs(Answer(DialogResult.OK), Answer(DialogResult.OK), Answer(DialogResult.OK))
+        Type(main, Keys.NumPad0, Keys.NumPad0, Keys.NumPad9, Keys.Enter)
+        Assert.Contains("Invalid command.", seen(0))
+        Assert.Equal(0, main.selectedPL)
+        Type(main, Keys.NumPad0, Keys.NumPad0, Keys.NumPad2, Keys.Enter)
+        Assert.Contains("There are no sheets in this play list", seen(1))
+        Assert.Equal({"01", "02", "0001"}, songs)
+        Assert.Equal(2, main.selectedPL)
     End Sub
 
     <Fact>

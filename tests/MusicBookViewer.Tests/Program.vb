@@ -80,12 +80,14 @@ Module Program
 
     ''' <summary>
     ''' A new timer for each step, since a timer does not tick again while its handler waits in a
-    ''' dialog that the step opened.
+    ''' dialog that the step opened. A dialog that was hidden counts as new when it shows again, as
+    ''' Mono's folder dialog does.
     ''' </summary>
     Private Sub WaitForDialog(ByVal steps As Queue(Of Action(Of Form)), ByVal known As HashSet(Of Form), ByVal seen As List(Of String))
         Dim timer As New Timer With {.Interval = 50}
         waiting.Add(timer)
         AddHandler timer.Tick, Sub()
+                                   known.RemoveWhere(Function(f) Not f.Visible)
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso Not known.Contains(f))
                                    If dialog Is Nothing Then Return
                                    timer.Stop()

@@ -91,7 +91,7 @@ Public Class ViewerTests
         Type(main, Keys.NumPad5, Keys.Enter)
         Assert.Equal(5, main.AxAcroPDF1.Page)
         Type(main, Keys.NumPad2, Keys.Multiply, Keys.Enter)
-        Assert.Contains("Invalid command.", seen(1))
+        Assert.Contains("Invalid command.", seen.Single())
         Assert.Equal("help.pdf", main.AxAcroPDF1.src)
     End Sub
 End Class

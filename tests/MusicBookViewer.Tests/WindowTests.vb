@@ -16,7 +16,7 @@ Public Class WindowTests
         Assert.Equal("c.pdf", Path.GetFileName(main.AxAcroPDF1.src))
         Dim title As String = Nothing
         OnDialogs(Sub(window As FullLists)
-                      Type(window, Keys.Divide, Keys.NumPad1, Keys.Enter)
+                      Type(window, Keys.Divide, Keys.NumPad1, Keys.Enter, Keys.Add)
                       title = window.Text
                       Type(window, Keys.NumPad0, Keys.Enter)
                   End Sub)
@@ -24,6 +24,8 @@ Public Class WindowTests
         Assert.Equal("All Files is Play List #1 - B", title)
         Assert.Equal(1, main.selectedPL)
         Assert.Equal("c.pdf", Path.GetFileName(main.AxAcroPDF1.src))
+        Dim chosen As Button = main.Panel1.Controls.OfType(Of Button)().Single(Function(b) b.Text.StartsWith("0003"))
+        Assert.Equal(Drawing.Color.LightGreen, chosen.BackColor)
     End Sub
 
     <Fact>
