@@ -29,7 +29,6 @@ Public Class FullLists
 
     Public command As String = String.Empty
     Private errortext As String = "Invalid value. Try again."
-    Private selectedPL As Integer = AcrobatPDFWin.selectedPL
 
     Private changedPL As Boolean
     Private command2 As String
