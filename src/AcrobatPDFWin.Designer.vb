@@ -26,14 +26,14 @@ Partial Class AcrobatPDFWin
         Me.AxAcroPDF1 = New AxAcroPDFLib.AxAcroPDF()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.PlayListsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PreviousInPlayListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NextInPlayListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BookListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Menu04ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SongListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FileListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Menu05ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PlayListEditorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BookListEditorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CommandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CloseProgramToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MessageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -66,7 +66,7 @@ Partial Class AcrobatPDFWin
         '
         Me.MenuStrip1.BackColor = System.Drawing.SystemColors.Window
         Me.MenuStrip1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlayListsToolStripMenuItem, Me.NextInPlayListToolStripMenuItem, Me.BookListToolStripMenuItem, Me.Menu04ToolStripMenuItem, Me.FileListToolStripMenuItem, Me.Menu05ToolStripMenuItem, Me.PlayListEditorToolStripMenuItem, Me.BookListEditorToolStripMenuItem, Me.HelpToolStripMenuItem, Me.CloseProgramToolStripMenuItem, Me.MessageToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlayListsToolStripMenuItem, Me.PreviousInPlayListToolStripMenuItem, Me.NextInPlayListToolStripMenuItem, Me.SongListToolStripMenuItem, Me.FileListToolStripMenuItem, Me.Menu05ToolStripMenuItem, Me.PlayListEditorToolStripMenuItem, Me.BookListEditorToolStripMenuItem, Me.CommandToolStripMenuItem, Me.CloseProgramToolStripMenuItem, Me.MessageToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1040, 24)
@@ -80,26 +80,26 @@ Partial Class AcrobatPDFWin
         Me.PlayListsToolStripMenuItem.Size = New System.Drawing.Size(120, 20)
         Me.PlayListsToolStripMenuItem.Text = "00 Play Lists on/off"
         '
+        'PreviousInPlayListToolStripMenuItem
+        '
+        Me.PreviousInPlayListToolStripMenuItem.Name = "PreviousInPlayListToolStripMenuItem"
+        Me.PreviousInPlayListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D1), System.Windows.Forms.Keys)
+        Me.PreviousInPlayListToolStripMenuItem.Size = New System.Drawing.Size(83, 20)
+        Me.PreviousInPlayListToolStripMenuItem.Text = "01 Previous"
+        '
         'NextInPlayListToolStripMenuItem
         '
         Me.NextInPlayListToolStripMenuItem.Name = "NextInPlayListToolStripMenuItem"
-        Me.NextInPlayListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D1), System.Windows.Forms.Keys)
-        Me.NextInPlayListToolStripMenuItem.Size = New System.Drawing.Size(83, 20)
-        Me.NextInPlayListToolStripMenuItem.Text = "01 Previous"
+        Me.NextInPlayListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D2), System.Windows.Forms.Keys)
+        Me.NextInPlayListToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
+        Me.NextInPlayListToolStripMenuItem.Text = "02 Next"
         '
-        'BookListToolStripMenuItem
+        'SongListToolStripMenuItem
         '
-        Me.BookListToolStripMenuItem.Name = "BookListToolStripMenuItem"
-        Me.BookListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D2), System.Windows.Forms.Keys)
-        Me.BookListToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
-        Me.BookListToolStripMenuItem.Text = "02 Next"
-        '
-        'Menu04ToolStripMenuItem
-        '
-        Me.Menu04ToolStripMenuItem.Name = "Menu04ToolStripMenuItem"
-        Me.Menu04ToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D3), System.Windows.Forms.Keys)
-        Me.Menu04ToolStripMenuItem.Size = New System.Drawing.Size(120, 20)
-        Me.Menu04ToolStripMenuItem.Text = "03 Song List on/off"
+        Me.SongListToolStripMenuItem.Name = "SongListToolStripMenuItem"
+        Me.SongListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D3), System.Windows.Forms.Keys)
+        Me.SongListToolStripMenuItem.Size = New System.Drawing.Size(120, 20)
+        Me.SongListToolStripMenuItem.Text = "03 Song List on/off"
         '
         'FileListToolStripMenuItem
         '
@@ -129,12 +129,12 @@ Partial Class AcrobatPDFWin
         Me.BookListEditorToolStripMenuItem.Size = New System.Drawing.Size(125, 20)
         Me.BookListEditorToolStripMenuItem.Text = "07 Sheet List Editor"
         '
-        'HelpToolStripMenuItem
+        'CommandToolStripMenuItem
         '
-        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
-        Me.HelpToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D8), System.Windows.Forms.Keys)
-        Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(100, 20)
-        Me.HelpToolStripMenuItem.Text = "08 Commands"
+        Me.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem"
+        Me.CommandToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D8), System.Windows.Forms.Keys)
+        Me.CommandToolStripMenuItem.Size = New System.Drawing.Size(100, 20)
+        Me.CommandToolStripMenuItem.Text = "08 Commands"
         '
         'CloseProgramToolStripMenuItem
         '
@@ -225,14 +225,14 @@ Partial Class AcrobatPDFWin
     Friend WithEvents AxAcroPDF1 As AxAcroPDFLib.AxAcroPDF
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents PlayListsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreviousInPlayListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NextInPlayListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BookListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Menu04ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SongListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Menu05ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PlayListEditorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BookListEditorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CloseProgramToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MessageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

@@ -939,25 +939,15 @@ Public Class AcrobatPDFWin
         loadfile("00")
     End Sub
 
-    ''' <summary>
-    ''' Wired to the item labelled "01 Previous". The code passed, not the handler name, decides the
-    ''' action.
-    ''' </summary>
-    Private Sub PreviousInPlayListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextInPlayListToolStripMenuItem.Click
+    Private Sub PreviousInPlayListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviousInPlayListToolStripMenuItem.Click
         loadfile("01")
     End Sub
 
-    ''' <summary>
-    ''' Wired to the item labelled "02 Next".
-    ''' </summary>
-    Private Sub NextInPlayListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BookListToolStripMenuItem.Click
+    Private Sub NextInPlayListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextInPlayListToolStripMenuItem.Click
         loadfile("02")
     End Sub
 
-    ''' <summary>
-    ''' Wired to the item labelled "03 Song List on/off".
-    ''' </summary>
-    Private Sub SongListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu04ToolStripMenuItem.Click
+    Private Sub SongListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SongListToolStripMenuItem.Click
         loadfile("03")
     End Sub
 
@@ -977,10 +967,7 @@ Public Class AcrobatPDFWin
         loadfile("07")
     End Sub
 
-    ''' <summary>
-    ''' Wired to the item labelled "08 Commands".
-    ''' </summary>
-    Private Sub CommandToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
+    Private Sub CommandToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommandToolStripMenuItem.Click
         loadfile("08")
     End Sub
 

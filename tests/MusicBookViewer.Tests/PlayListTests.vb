@@ -48,9 +48,9 @@ Public Class PlayListTests
         Assert.Contains("You have reached the top of the play list", seen(1))
         main.Panel1.Controls.OfType(Of Button)().Last().PerformClick()
         Assert.Equal("b.pdf", Shown(main))
-        main.BookListToolStripMenuItem.PerformClick()
-        Assert.Contains("You have reached the end of the play list", seen(2))
         main.NextInPlayListToolStripMenuItem.PerformClick()
+        Assert.Contains("You have reached the end of the play list", seen(2))
+        main.PreviousInPlayListToolStripMenuItem.PerformClick()
         Assert.Equal("d.pdf", Shown(main))
         Dim width As Integer = main.Panel1.Width
         Type(main, Keys.F3)
