@@ -719,27 +719,27 @@ Public Class AcrobatPDFWin
     End Function
 
     ''' <summary>
-    ''' Maps raw key codes to command characters. 96 to 105 are the numeric pad digits and 48 to 57
-    ''' the top-row digits. An unmapped key returns the string "-1", which the caller tests for.
+    ''' Maps key codes to command characters. NumPad0 to NumPad9 are the numeric pad digits and D0 to
+    ''' D9 the top-row digits. An unmapped key returns the string "-1", which the caller tests for.
     ''' </summary>
     Private Function getSign(ByVal sign As Integer) As String
         Select Case sign
-            ' 55 (top-row 7) is matched here before the 48 To 57 range, so it always yields "/"
+            ' D7 (top-row 7) is matched here before the D0 To D9 range, so it always yields "/"
             ' and never "7". The digit 7 comes only from the numeric pad.
-            Case 111, 55
+            Case Keys.Divide, Keys.D7
                 Return "/"
-            Case 106, 191
+            Case Keys.Multiply, Keys.OemQuestion
                 Return "*"
-            Case 109, 189
+            Case Keys.Subtract, Keys.OemMinus
                 Return "-"
-            Case 107, 187
+            Case Keys.Add, Keys.Oemplus
                 Return "+"
-            Case 96 To 105
-                Return (sign - 96).ToString
-            Case 48 To 57
-                Return (sign - 48).ToString
+            Case Keys.NumPad0 To Keys.NumPad9
+                Return (sign - Keys.NumPad0).ToString
+            Case Keys.D0 To Keys.D9
+                Return (sign - Keys.D0).ToString
             Case Else
-                Return CStr(-1)
+                Return "-1"
         End Select
     End Function
 

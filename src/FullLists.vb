@@ -374,14 +374,14 @@ Public Class FullLists
     End Sub
 
     ''' <summary>
-    ''' Maps key codes 96 to 105 (keypad) and 48 to 57 (top row) to "0" to "9". Any other key gives
-    ''' "-1".
+    ''' Maps key codes NumPad0 to NumPad9 (keypad) and D0 to D9 (top row) to "0" to "9". Any other
+    ''' key gives "-1".
     ''' </summary>
     Private Function getSign(ByVal sign As Integer) As String
-        If sign >= 96 And sign <= 105 Then
-            Return (sign - 96).ToString
-        ElseIf sign >= 48 And sign <= 57 Then
-            Return (sign - 48).ToString
+        If sign >= Keys.NumPad0 And sign <= Keys.NumPad9 Then
+            Return (sign - Keys.NumPad0).ToString
+        ElseIf sign >= Keys.D0 And sign <= Keys.D9 Then
+            Return (sign - Keys.D0).ToString
         Else : Return -1
         End If
     End Function

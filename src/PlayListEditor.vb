@@ -373,7 +373,7 @@ Public Class PlayListEditor
         tab.HeadersRow.SetColors(Color.White, Color.Navy)
         tab.HeadersRow.SetContentAlignment(ContentAlignment.MiddleLeft)
         tab.SetColors(Color.Black, Color.White, Color.Gainsboro)
-        tab.SetBorders(Color.Black, 1, CType(6, Gios.Pdf.BorderType))
+        tab.SetBorders(Color.Black, 1, BorderType.CompleteGrid)
         tab.SetColumnsWidth(New Integer() {50, 100, 50, 200})
         tab.SetContentAlignment(ContentAlignment.MiddleLeft)
         tab.Columns(1).SetContentAlignment(ContentAlignment.MiddleLeft)
