@@ -715,7 +715,7 @@ Public Class AcrobatPDFWin
     ''' Pads to two digits: 3 gives "03", and 12 or 123 are returned unchanged.
     ''' </summary>
     Private Function tal_str(ByVal tal As Integer) As String
-        If tal < 10 Then tal_str = "0" & CStr(tal) Else tal_str = CStr(tal) : If tal_str Is Nothing Then tal_str = ""
+        If tal < 10 Then tal_str = "0" & CStr(tal) Else tal_str = CStr(tal)
     End Function
 
     ''' <summary>

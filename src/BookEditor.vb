@@ -489,9 +489,8 @@ Public Class BookEditor
     End Sub
 
     Private Sub createBookList(ByVal state As Boolean) ' state=true: user data folder
-        Dim doc As New PdfDocument
         ' A4 landscape, 29.7 x 21 cm.
-        doc = New PdfDocument(PdfDocumentFormat.InCentimeters(29.7, 21.0))
+        Dim doc As New PdfDocument(PdfDocumentFormat.InCentimeters(29.7, 21.0))
         Dim font As New Font("Verdana", 10)
         Dim clr As Color = Color.Black
         createTable()
@@ -583,12 +582,12 @@ Public Class BookEditor
         If aCol2.Width = 0 Then
             'Show path file name
             aCol2.Width = CInt(f * 275)
-            aCol3.Width = CInt(0)
+            aCol3.Width = 0
             TextBox2.Visible = False
             Label1.Visible = True
         Else
             'Show short file name
-            aCol2.Width = CInt(0)
+            aCol2.Width = 0
             aCol3.Width = CInt(f * 275)
             TextBox2.Visible = True
             Label1.Visible = False

@@ -143,7 +143,7 @@ Public Class FileListWindow
     Private Sub loaddrives()
         ListBox1.Items.Clear()
         Dim drive As IO.DriveInfo
-        Dim drives As [String]() = IO.Directory.GetLogicalDrives()
+        Dim drives As String() = IO.Directory.GetLogicalDrives()
         For i As Integer = 0 To drives.Length - 1
             drive = New IO.DriveInfo(drives(i))
             If drive.IsReady Then
@@ -196,11 +196,7 @@ Public Class FileListWindow
                 loadFiles(folder)
                 ' find the folder you just left to reposition the selection on it
                 Dim items As Integer = ListBox1.FindStringExact(lastfolder)
-                If items >= ListBox1.Items.Count - 1 Then
-                    ListBox1.SelectedIndex = items
-                Else
-                    ListBox1.SelectedIndex = items
-                End If
+                ListBox1.SelectedIndex = items
             Else
                 loaddrives()
                 Label5.Text = "Select Drive"

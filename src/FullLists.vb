@@ -317,7 +317,6 @@ Public Class FullLists
             ' gives "39".
             command = info.RowIndex * 10 + info.ColumnIndex - 1 & ""
             runCommand()
-        Else : Exit Sub
         End If
     End Sub
 

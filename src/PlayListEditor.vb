@@ -358,9 +358,8 @@ Public Class PlayListEditor
     Private Sub createPlayList()
         ' re-creates the playlists pdf file in user areal
 
-        Dim pdfd As New PdfDocument() ' the pdf document instance
         ' The page size is 21 x 29.7 cm.
-        pdfd = New PdfDocument(PdfDocumentFormat.InCentimeters(21, 29.7))
+        Dim pdfd As New PdfDocument(PdfDocumentFormat.InCentimeters(21, 29.7)) ' the pdf document instance
 
         Dim ft As Font = New Font("Verdana", 10)
         Dim fc As Color = Color.Black
@@ -472,8 +471,7 @@ Public Class PlayListEditor
         Me.Refresh()
     End Sub
     Private Sub onlineHelpMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnlineHelpToolStripMenuItem.Click
-        Dim test As System.Diagnostics.Process
-        test = System.Diagnostics.Process.Start(hp & "/help.htm")
+        System.Diagnostics.Process.Start(hp & "/help.htm")
     End Sub
     Private Sub helpContents_Menu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpContentsToolStripMenuItem.Click
         Help.ShowHelp(Me, HelpProvider1.HelpNamespace)
@@ -483,8 +481,7 @@ Public Class PlayListEditor
         Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.Find, "")
     End Sub
     Private Sub TechnicalHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TechnicalHelpToolStripMenuItem.Click
-        Dim test As System.Diagnostics.Process
-        test = System.Diagnostics.Process.Start(tech)
+        System.Diagnostics.Process.Start(tech)
     End Sub
 
     Private Sub aboutMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
@@ -499,8 +496,7 @@ Public Class PlayListEditor
     End Sub
 
     Private Sub CheckForNewVersion_MenuItem(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForNewVersionToolStripMenuItem.Click
-        Dim test As System.Diagnostics.Process
         ' The running version is appended after '#' in the link.
-        test = System.Diagnostics.Process.Start(hp & "/index.htm" & "#" & Application.ProductVersion)
+        System.Diagnostics.Process.Start(hp & "/index.htm" & "#" & Application.ProductVersion)
     End Sub
 End Class

@@ -31,10 +31,6 @@ Public Class PdfDocument
         End If
     End Sub
 
-    Public Sub New()
-        Me.New(PdfDocumentFormat.InCentimeters(21, 29.7))
-    End Sub
-
     Public Sub New(ByVal format As PdfDocumentFormat)
         Me.Format = format
     End Sub
